@@ -1,0 +1,7 @@
+Public Class frmSplash
+
+    Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblName.Text = strProgramName & " " & strProgramVersion
+        picLogo.Image = Image.FromFile(strLogoPath)
+    End Sub
+End Class
