@@ -1,5 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks, which no package serves: only the members that
-' frmSettings.Designer.vb uses. The container draws its line shapes on its own surface.
+' frmSettings.Designer.vb uses. The container draws its line shapes on its own surface and
+' scales them with the form.
 Namespace Global.Microsoft.VisualBasic.PowerPacks
 
     Public MustInherit Class Shape
@@ -7,6 +8,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         Public Property BorderColor As Color
 
         Friend MustOverride Sub DrawShape(ByVal objGraphics As Graphics)
+        Friend MustOverride Sub ScaleShape(ByVal sizFactor As SizeF)
     End Class
 
     Public Class LineShape
@@ -21,6 +23,13 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 objGraphics.DrawLine(penBorder, X1, Y1, X2, Y2)
             End Using
         End Sub
+
+        Friend Overrides Sub ScaleShape(ByVal sizFactor As SizeF)
+            X1 = CInt(X1 * sizFactor.Width)
+            X2 = CInt(X2 * sizFactor.Width)
+            Y1 = CInt(Y1 * sizFactor.Height)
+            Y2 = CInt(Y2 * sizFactor.Height)
+        End Sub
     End Class
 
     Public Class ShapeContainer
@@ -32,6 +41,14 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 objShape.DrawShape(e.Graphics)
             Next
             MyBase.OnPaint(e)
+        End Sub
+
+        ' The shapes grow with the form when it scales to the screen's font.
+        Protected Overrides Sub ScaleControl(ByVal sizFactor As SizeF, ByVal specified As BoundsSpecified)
+            For Each objShape As Shape In Shapes
+                objShape.ScaleShape(sizFactor)
+            Next
+            MyBase.ScaleControl(sizFactor, specified)
         End Sub
     End Class
 
