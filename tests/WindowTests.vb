@@ -8,6 +8,7 @@ Public Class WindowTests
     <Fact>
     Public Sub FirstStartOpensSettingsFirstAndSaveBringsUpTheMainWindow()
         fnctUseSettings("Random/firstBoot=1", "Privacy/sendStats=1")
+        strComputerProcessorCount = Nothing
         Dim frmMain As frmRecode = fnctStartProgram()
         Dim frmFirst As frmSettings = Application.OpenForms.OfType(Of frmSettings)().Single()
 
@@ -16,6 +17,7 @@ Public Class WindowTests
         Assert.False(frmMain.Visible)
         Assert.True(blnFirstTime)
         Assert.False(blnSendStats)
+        Assert.Null(strComputerProcessorCount)
         frmFirst.btnSave.PerformClick()
         Assert.True(frmMain.Visible)
         Assert.Equal("0", fnctReadSetting("Random", "firstBoot"))
@@ -91,7 +93,9 @@ Public Class WindowTests
     <Fact>
     Public Sub AboutShowsVersionIdentifierAndIconAndCloses()
         fnctUseSettings()
+        strComputerProcessorCount = Nothing
         Dim frmMain As frmRecode = fnctStartProgram()
+        Assert.Equal(Environment.ProcessorCount.ToString(), strComputerProcessorCount)
         strComputernaam = "Pentium"
         frmMain.btnAbout.PerformClick()
         Dim frmOpened As frmAbout = Application.OpenForms.OfType(Of frmAbout)().Single()
