@@ -20,7 +20,7 @@ Public Class frmRecode
     End Sub
 
     Private Sub frmRecode_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
-        btnUpdate.Visible = blnEnableInternet And blnUpdateEnabled
+        btnUpdate.Visible = blnUpdateEnabled
     End Sub
 
     Private Sub btnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettings.Click
