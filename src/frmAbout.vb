@@ -9,9 +9,9 @@ Public Class frmAbout
 
         lblVersionInfo.Text = strProgramVersion
         lblIdentifierInfo.Text = FirstStartKey
-        ' Image.FromFile keeps the icon file locked until the image is disposed, and throws if the
-        ' path does not exist.
-        PictureBox1.Image = Image.FromFile(strInfoIconPath)
+        ' The icon is read into memory, so the file is not kept locked; this throws if the path
+        ' does not exist.
+        PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strInfoIconPath)))
         ' Line breaks are fixed here, so the label does not rewrap this text.
         Label2.Text = "TelnoMex is a free conversion utility for video and audio. " & vbCrLf & _
                       "It has been created to make conversion easy, free, and" & vbCrLf & _

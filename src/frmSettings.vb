@@ -117,7 +117,10 @@ Public Class frmSettings
             blnSendStats = True
         End If
         newIni.GetSection("Random").GetKey("firstBoot").value = "0"
-        newIni.GetSection("Visual").GetKey("NotificationTime").value = ComboBox1.SelectedItem.ToString
+        ' With nothing selected, the stored time stays as it is.
+        If ComboBox1.SelectedItem IsNot Nothing Then
+            newIni.GetSection("Visual").GetKey("NotificationTime").value = ComboBox1.SelectedItem.ToString
+        End If
         blnFirstTime = False
         newIni.SaveINI(strConfigPath)
         btnCancel.Enabled = True

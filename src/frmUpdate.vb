@@ -13,8 +13,8 @@ Public Class frmUpdate
     Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = strProgramName + " | There's a new update available.."
         lblNewVersion.Text = "New version: " + strProgramNewVersion + " | Your version: " + strProgramVersion
-        ' Image.FromFile throws if the logo file is missing and keeps it locked while the image
-        ' exists.
-        picUpdater.Image = Image.FromFile(strLogoPath)
+        ' The logo is read into memory, so the file is not kept locked; this throws if the logo
+        ' file is missing.
+        picUpdater.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLogoPath)))
     End Sub
 End Class

@@ -57,6 +57,18 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub SaveKeepsAStoredTimeThatNoItemMatches()
+        fnctUseSettings("Visual/NotificationTime=7")
+        Dim frmOpened As frmSettings = TelnoMex.My.MyProject.Forms.frmSettings
+        frmOpened.Show()
+        Assert.Null(frmOpened.ComboBox1.SelectedItem)
+        frmOpened.btnSave.PerformClick()
+
+        Assert.True(frmOpened.IsDisposed)
+        Assert.Equal("7", fnctReadSetting("Visual", "NotificationTime"))
+    End Sub
+
+    <Fact>
     Public Sub CancelKeepsTheFileAndTheGlobals()
         fnctUseSettings()
         Dim frmMain As frmRecode = fnctStartProgram()
