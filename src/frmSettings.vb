@@ -4,7 +4,7 @@ Public Class frmSettings
     ''' Turning internet off clears and locks both update options; turning it back on unlocks them
     ''' but leaves them unchecked.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableInternet.CheckedChanged
+    Private Sub chkEnableInternet_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableInternet.CheckedChanged
         If Not chkEnableInternet.Checked Then
             chkEnableUpdate.Checked = False
             chkEnableUpdate.Enabled = False
